@@ -32,13 +32,13 @@ Partial Public Class Campeonatos_Replicar_Equipos
             myRow = New TableRow
 
             If myDr.Item("tor_ID") = Request("tor") Then
-                myCelda.Controls.Add(New LiteralControl("Replicar equipos del torneo " & myDr.Item("tor_Nombre")))
+                myCelda.Controls.Add(New LiteralControl(Server.HtmlEncode("Replicar equipos del torneo " & myDr.Item("tor_Nombre"))))
             End If
 
             myCeldaEquipos = New TableCell
             With myCeldaEquipos
                 If Not IsDBNull(myDr.Item("tor_Nombre")) Then
-                    .Controls.Add(New LiteralControl(myDr.Item("tor_Nombre")))
+                    .Controls.Add(New LiteralControl(Server.HtmlEncode(myDr.Item("tor_Nombre"))))
                 Else
                     .Controls.Add(New LiteralControl("--"))
                 End If
@@ -48,7 +48,7 @@ Partial Public Class Campeonatos_Replicar_Equipos
 
             myCeldaDescripcion = New TableCell
             With myCeldaDescripcion
-                .Controls.Add(New LiteralControl(myDr.Item("tor_Descripcion")))
+                .Controls.Add(New LiteralControl(Server.HtmlEncode(Convert.ToString(myDr.Item("tor_Descripcion")))))
                 .CssClass = "Lista"
             End With
             myRow.Cells.Add(myCeldaDescripcion)

@@ -13,8 +13,8 @@ Public Class PageTests
         Dim html = Client.GetStringAsync(PageUrl).Result
         Assert.Contains("Campeonato Apertura", html)
         Assert.Contains("La bajada del Apertura", html)
-        Assert.Contains("Replicar equipos del torneo Torneo Diez", html)
-        Assert.Contains("<td class=""Lista"">Torneo Once</td>", html)
+        Assert.Contains("Replicar equipos del torneo Torneo &lt;b&gt;Diez&lt;/b&gt;", html)
+        Assert.Contains("<td class=""Lista"">Torneo &lt;b&gt;Once&lt;/b&gt;</td><td class=""Lista"">Descripcion &lt;i&gt;once&lt;/i&gt;</td>", html)
         Assert.Contains("<td class=""Lista"">--</td><td class=""Lista"">Descripcion doce</td>", html)
         Dim links = Regex.Matches(html, "Replicar\.aspx\?tipo=Equipos&amp;cam=1&amp;tor=10&amp;tor2=(\d+)").Select(Function(m) m.Groups(1).Value)
         Assert.Equal({"11", "12"}, links)
