@@ -1,7 +1,7 @@
 Imports System.Configuration
 Imports MySqlConnector
 Public Class cls_Campeonato
-    Public Function Campoenato_Pk(ByVal cam As String) As DataSet
+    Public Function Campeonato_Pk(ByVal cam As String) As DataSet
         Return Consulta("SELECT cam_Desc, cam_Bajada FROM Campeonatos WHERE cam_ID = @cam", cam)
     End Function
     Public Function Torneos(ByVal cam As String) As DataSet
