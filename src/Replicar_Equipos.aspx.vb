@@ -5,7 +5,7 @@ Partial Public Class Campeonatos_Replicar_Equipos
     Inherits System.Web.UI.Page
     Dim obj_Campeonatos As New cls_Campeonato
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim Ds_Campeonatos As New DataSet
+        Dim Ds_Campeonatos As DataSet
         Ds_Campeonatos = obj_Campeonatos.Campeonato_Pk(Request("cam"))
         Dim myDr As DataRow
         For Each myDr In Ds_Campeonatos.Tables(0).Rows
