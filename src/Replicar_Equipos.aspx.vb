@@ -18,7 +18,7 @@ Partial Public Class Campeonatos_Replicar_Equipos
         Dim myCelda, myCeldaEquipos, myCeldaDescripcion, myCeldaAccion As TableCell
         Dim myRow As TableRow
 
-        Ds_Torneos = obj_Campeonatos.Torneos(Request("Cam"))
+        Ds_Torneos = obj_Campeonatos.Torneos(Request("cam"))
 
         myRow = New TableRow
         myRow.CssClass = "CabezaLista"
