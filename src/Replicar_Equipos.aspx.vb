@@ -15,7 +15,7 @@ Partial Public Class Campeonatos_Replicar_Equipos
 
         Next
         Dim Ds_Torneos As DataSet
-        Dim myCelda, myCeldaEquipos, myCeldaDescripcion, myCeldaAccion As TableCell
+        Dim myCelda, myCeldaNombre, myCeldaDescripcion, myCeldaAccion As TableCell
         Dim myRow As TableRow
 
         Ds_Torneos = obj_Campeonatos.Torneos(Request("cam"))
@@ -35,8 +35,8 @@ Partial Public Class Campeonatos_Replicar_Equipos
                 myCelda.Controls.Add(New LiteralControl(Server.HtmlEncode("Replicar equipos del torneo " & myDr.Item("tor_Nombre"))))
             End If
 
-            myCeldaEquipos = New TableCell
-            With myCeldaEquipos
+            myCeldaNombre = New TableCell
+            With myCeldaNombre
                 If Not IsDBNull(myDr.Item("tor_Nombre")) Then
                     .Controls.Add(New LiteralControl(Server.HtmlEncode(myDr.Item("tor_Nombre"))))
                 Else
@@ -44,7 +44,7 @@ Partial Public Class Campeonatos_Replicar_Equipos
                 End If
                 .CssClass = "Lista"
             End With
-            myRow.Cells.Add(myCeldaEquipos)
+            myRow.Cells.Add(myCeldaNombre)
 
             myCeldaDescripcion = New TableCell
             With myCeldaDescripcion
